@@ -372,6 +372,7 @@ Public Class frm_Principal
         txtcodigo.Text = c_Var.nuevo_codigo
         picImagen.BackColor = Drawing.Color.Transparent
         picImagen.Tag = c_Var.VarGBD_EMPTY
+        picImagen.Image = Nothing
         cmdColor.BackColor = Drawing.Color.Transparent
         cmdColor.Tag = c_Var.VarGBD_EMPTY
 
@@ -649,6 +650,62 @@ Public Class frm_Principal
         Next
         panelFormasPago.MostrarLista(lista)
     End Sub
+
+    ''' <summary>
+    ''' Shows row _lista_items of the VarGBD_TFCP table, or empty fields when it has no rows, and ends
+    ''' any edit mode. _cfg_codigo becomes the shown code, which the code lookup leaves out and
+    ''' GuardarCMD_Hijo deletes. _primera_carga is False while the fields are filled, so Text_Change
+    ''' takes this for no edit; a user's typing afterwards is one.
+    ''' </summary>
+    Sub MostrarFormaPago()
+        _primera_carga = c_Var.Fix_False
+        fm_boton.Visible = c_Var.Fix_False
+        _tipoModifiCabecera = c_Var.VarGBD_EMPTY
+        If _tabla.Tables(c_Var.VarGBD_TFCP).Rows.Count = c_Var.VarGBD_CERO Then
+            LimpiarCampos()
+        Else
+            Dim fila As DataRow = _tabla.Tables(c_Var.VarGBD_TFCP).Rows(CInt(_lista_items))
+            Dim forma As New FormaPago(fila(c_Var.VarGBD_C0).ToString(), fila(c_Var.var_FM_nombre).ToString(), fila(c_Var.var_FM_imagen).ToString(), fila(c_Var.var_FM_color).ToString(), fila(c_Var.var_FM_activo).ToString())
+            Dim objeto As PanelTactil.ObjetoPanel = CrearObjetoPanel(forma, 0, 10)
+            _cfg_codigo = fila(c_Var.VarGBD_C0)
+            txtcodigo.Text = forma.codigo
+            txtnombre.Text = forma.nombre
+            cmdColor.BackColor = objeto.ColorBoton
+            cmdColor.Tag = forma.color
+            picImagen.Image = objeto.ImagenPictureBox
+            picImagen.Tag = forma.imagen
+        End If
+        _primera_carga = c_Var.Fix_True
+    End Sub
+
+    ''' <summary>
+    ''' Stores the shown payment method: a new row in mode Nuevo, else the row of code _cfg_codigo.
+    ''' An image picked outside the images folder is copied into it, so the row keeps only its file
+    ''' name. The list is then reloaded and the stored row shown. False when ComprobarDatos refuses.
+    ''' </summary>
+    Function guardar_datos() As Boolean
+        If Not ComprobarDatos() Then Return False
+        Dim imagen As String = IIf(picImagen.Tag Is Nothing, c_Var.VarGBD_EMPTY, picImagen.Tag)
+        If Path.IsPathRooted(imagen) Then
+            Dim carpeta As String = Application.StartupPath & c_Var.var_FM_carpetaImagenes
+            Directory.CreateDirectory(carpeta)
+            If Path.GetFullPath(carpeta & Path.GetFileName(imagen)) <> Path.GetFullPath(imagen) Then
+                File.Copy(imagen, carpeta & Path.GetFileName(imagen), True)
+            End If
+            imagen = Path.GetFileName(imagen)
+        End If
+        Dim cmd As New OleDbCommand(IIf(_tipoModifiCabecera = c_Var.var_Nuevo, c_Var.var_FM_Insertar, c_Var.var_FM_Actualizar), _Connection)
+        cmd.Parameters.AddWithValue("@codigo", Trim(txtcodigo.Text))
+        cmd.Parameters.AddWithValue("@nombre", Trim(txtnombre.Text))
+        cmd.Parameters.AddWithValue("@imagen", imagen)
+        cmd.Parameters.AddWithValue("@color", IIf(cmdColor.Tag Is Nothing, c_Var.VarGBD_EMPTY, cmdColor.Tag))
+        If _tipoModifiCabecera <> c_Var.var_Nuevo Then cmd.Parameters.AddWithValue("@anterior", _cfg_codigo)
+        cmd.ExecuteNonQuery()
+        CargarFormasPago()
+        BuscarEnTabla(Trim(txtcodigo.Text))
+        MostrarFormaPago()
+        Return True
+    End Function
 
     ''' <summary>
     ''' Builds one touch-panel button. Valor keeps the FormaPago so the click handler can find the

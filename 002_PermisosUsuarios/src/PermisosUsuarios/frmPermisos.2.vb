@@ -8,7 +8,7 @@ Partial Class frmPermisos
     ''' Records the current size as the baseline that the resize handlers read from ScaleX and
     ''' ScaleY.
     ''' </summary>
-    Private Sub SaveWindowSize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveWindowSize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.ResizeBegin
         Helpers.AppGlobals.ScaleX = Me.Width
         Helpers.AppGlobals.ScaleY = Me.Height
     End Sub
@@ -18,7 +18,7 @@ Partial Class frmPermisos
     ''' before CambiarTamaño runs, so it receives both the stored and the new size. The result is
     ''' stored afterwards as the baseline for the next resize.
     ''' </summary>
-    Private Sub OnFormResize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnFormResize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.ResizeEnd
         Dim anchoAnterior As Double
         Dim altoAnterior As Double
         anchoAnterior = Me.Width
@@ -35,7 +35,7 @@ Partial Class frmPermisos
     ''' Does the same steps as OnFormResize, but only when the window is maximized. In any other
     ''' state it leaves the form and the stored baseline untouched.
     ''' </summary>
-    Private Sub OnFormResizeMaximized(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnFormResizeMaximized(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If Me.WindowState = FormWindowState.Maximized Then
             Dim anchoAnterior As Double
             Dim altoAnterior As Double
@@ -95,6 +95,7 @@ Partial Class frmPermisos
         Helpers.AppGlobals.Colorizer.AumentarIndicecol()
         Helpers.AppGlobals.Colorizer.ColorearFormulario(Me)
         trvPermisos.BackColor = Helpers.AppGlobals.Colorizer.ObtenercolorTextBox
+        trvPermisos.ForeColor = Helpers.AppGlobals.Colorizer.Obtenercolorletra
     End Sub
 
     Private Sub OnZoom3Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fr_Zoom3.Click
