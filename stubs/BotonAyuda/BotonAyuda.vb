@@ -1,6 +1,5 @@
 ' Stand-in for the suite's BotonAyuda library: a help button that opens its help web page
 ' (WebAyuda) with the system's browser.
-Imports System.ComponentModel
 
 Namespace Global.BotonAyuda
 
@@ -18,11 +17,7 @@ Namespace Global.BotonAyuda
         Protected Overrides Sub OnClick(e As EventArgs)
             MyBase.OnClick(e)
             If String.IsNullOrEmpty(WebAyuda) Then Return
-            Try
-                Process.Start(New ProcessStartInfo(WebAyuda) With {.UseShellExecute = True})
-            Catch ex As Win32Exception
-                MessageBox.Show("No se pudo abrir la ayuda " & WebAyuda & ": " & ex.Message, "Ayuda")
-            End Try
+            Process.Start(New ProcessStartInfo(WebAyuda) With {.UseShellExecute = True})
         End Sub
     End Class
 

@@ -52,8 +52,7 @@ Namespace Global.Utilidades
 
         ''' <summary>
         ''' Runs UPDATE tabla SET campo = valor (1 or 0) followed by the where text; returns the rows
-        ''' changed. The real library also logs sql for the migration route (ruta, sugerirRuta) and
-        ''' for the computer codigoHijo; the stand-in has nowhere to send it, so those go unused.
+        ''' changed. The other arguments are not used by the stand-in.
         ''' </summary>
         Public Function Update_BD_Local(tabla As String, sql As String, ruta As String, sugerirRuta As Boolean, where As String, valor As Boolean, campo As String, x As String, y As String, codigoHijo As Long) As Integer
             Using cmd As New OleDbCommand("UPDATE " & tabla & " SET " & campo & " = ? " & where, _conexion)

@@ -60,7 +60,7 @@ Public Class btnOnOff
         g.FillEllipse(Brushes.White, boton)
         Dim texto As New Rectangle(If(_valor, pista.Left, pista.Left + alto - 3), pista.Top, pista.Width - alto + 3, alto)
         Using letra As New Font(Font.FontFamily, Math.Max(alto / 3.0F, 6.0F), FontStyle.Bold)
-            TextRenderer.DrawText(g, If(_valor, "ON", "OFF"), letra, texto, Color.White, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+            TextRenderer.DrawText(g, If(_valor, "ON", "OFF"), letra, texto, Color.White, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine Or TextFormatFlags.NoClipping)
         End Using
     End Sub
 End Class
