@@ -9,22 +9,15 @@ Namespace Global.Buscar
 
         ''' <summary>Shows the list modally; the chosen "Nombre--Codigo" line, or "".</summary>
         Public Function Buscar(conexion As OleDbConnection) As String
-            Dim tabla As New DataTable()
-            Dim adaptador As New OleDbDataAdapter("SELECT Codigo, Nombre FROM FormasPago WHERE Eliminado = 0 ORDER BY Codigo", conexion)
-            adaptador.Fill(tabla)
-            Using ventana As New frmBuscar()
-                For Each fila As DataRow In tabla.Rows
-                    ventana.lstFormasPago.Items.Add(fila("Nombre").ToString() & "--" & fila("Codigo").ToString())
-                Next
-                If ventana.ShowDialog() = DialogResult.OK AndAlso ventana.lstFormasPago.SelectedIndex >= 0 Then
-                    Return ventana.lstFormasPago.SelectedItem.ToString()
-                End If
-            End Using
-            Return ""
+            Dim fila As DataRow = frmBuscar.Elegir(conexion, 0, "Buscar forma de pago", "Aceptar")
+            Return If(fila Is Nothing, "", fila("Nombre").ToString() & "--" & fila("Codigo").ToString())
         End Function
     End Class
 
-    ''' <summary>The modal list window: lstFormasPago, cmdAceptar (OK), cmdCancelar (Cancel).</summary>
+    ''' <summary>
+    ''' The modal list window of payment methods: lstFormasPago, cmdAceptar (OK), cmdCancelar
+    ''' (Cancel). The Recuperar stand-in shows the deleted ones in it too.
+    ''' </summary>
     Public Class frmBuscar
         Inherits Form
 
@@ -32,9 +25,28 @@ Namespace Global.Buscar
         Friend WithEvents cmdAceptar As New Button()
         Friend WithEvents cmdCancelar As New Button()
 
+        ''' <summary>The row chosen among those with that Eliminado value, or Nothing.</summary>
+        Public Shared Function Elegir(conexion As OleDbConnection, eliminado As Integer, titulo As String, textoAceptar As String) As DataRow
+            Dim tabla As New DataTable()
+            Dim cmd As New OleDbCommand("SELECT Codigo, Nombre FROM FormasPago WHERE Eliminado = ? ORDER BY Codigo", conexion)
+            cmd.Parameters.AddWithValue("@eliminado", eliminado)
+            Dim adaptador As New OleDbDataAdapter(cmd)
+            adaptador.Fill(tabla)
+            Using ventana As New frmBuscar()
+                ventana.Text = titulo
+                ventana.cmdAceptar.Text = textoAceptar
+                For Each fila As DataRow In tabla.Rows
+                    ventana.lstFormasPago.Items.Add(fila("Nombre").ToString() & "--" & fila("Codigo").ToString())
+                Next
+                If ventana.ShowDialog() = DialogResult.OK AndAlso ventana.lstFormasPago.SelectedIndex >= 0 Then
+                    Return tabla.Rows(ventana.lstFormasPago.SelectedIndex)
+                End If
+            End Using
+            Return Nothing
+        End Function
+
         Public Sub New()
             Name = "frmBuscar"
-            Text = "Buscar forma de pago"
             FormBorderStyle = FormBorderStyle.FixedDialog
             MaximizeBox = False
             MinimizeBox = False
@@ -45,7 +57,6 @@ Namespace Global.Buscar
             lstFormasPago.Name = "lstFormasPago"
             lstFormasPago.SetBounds(10, 10, 300, 240)
             cmdAceptar.Name = "cmdAceptar"
-            cmdAceptar.Text = "Aceptar"
             cmdAceptar.DialogResult = DialogResult.OK
             cmdAceptar.SetBounds(100, 260, 100, 30)
             cmdCancelar.Name = "cmdCancelar"
