@@ -195,6 +195,43 @@ Public Class PruebasApp
     End Sub
 
     <Fact>
+    Public Sub P6_AyudaBuscaElFicheroConElNombreDelTitulo()
+        Dim f = AbrirPermisos()
+        f.cmdCambiarContraseña.PerformClick()
+        _reloj.Start()
+        f.cmd_Ayuda.PerformClick()
+        Dim aviso As Form = Assert.Single(_modales)
+        Assert.Contains("permisosdeusuarios.chm", aviso.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(aviso))
+    End Sub
+
+    <Fact>
+    Public Sub P7_LaBanderaAbreLaConfiguracionRegional()
+        Dim f = AbrirPermisos()
+        Pulsar(f.Bandera)
+        Assert.Contains(Application.OpenForms.Cast(Of Form), Function(x) TypeOf x Is ConfRegional.frm_Principal)
+    End Sub
+
+    <Fact>
+    Public Sub P9_ReducirColoresYArrastrarElBorde()
+        Dim f = AbrirPermisos()
+        Dim ancho As Integer = f.Width
+        Dim fondo As Color = f.frHijo.BackColor
+        f.fr_Zoom1.PerformClick()
+        Assert.True(f.Width < ancho)
+        f.fr_Zoom2.PerformClick()
+        Assert.NotEqual(fondo, f.frHijo.BackColor)
+        Dim arbol As Integer = f.trvPermisos.Width
+        Evento(f, "OnResizeBegin")
+        f.Width *= 2
+        Evento(f, "OnResizeEnd")
+        Assert.True(f.trvPermisos.Width > arbol * 1.5)
+    End Sub
+
+    Private Shared Sub Evento(f As Form, metodo As String)
+        GetType(Form).GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
     Public Sub L1_PermisosIgualesSoloSiCoincidenLibreriaFormularioYBoton()
         Dim p As New Permisos("FormasPago", "frm_Principal", "")
         Assert.True(p.Equals(New Permisos("FormasPago", "frm_Principal", Nothing)))
