@@ -652,7 +652,8 @@ Public Class frm_Principal
     End Sub
 
     ''' <summary>
-    ''' Shows row _lista_items of the VarGBD_TFCP table, or empty fields when it has no rows, and ends
+    ''' Shows row _lista_items of the VarGBD_TFCP table (the last row when _lista_items is past the end,
+    ''' as after deleting the last), or empty fields when it has no rows, and ends
     ''' any edit mode. _cfg_codigo becomes the shown code, which the code lookup leaves out and
     ''' GuardarCMD_Hijo deletes. _primera_carga is False while the fields are filled, so Text_Change
     ''' takes this for no edit; a user's typing afterwards is one.
@@ -664,6 +665,7 @@ Public Class frm_Principal
         If _tabla.Tables(c_Var.VarGBD_TFCP).Rows.Count = c_Var.VarGBD_CERO Then
             LimpiarCampos()
         Else
+            If _lista_items >= _tabla.Tables(c_Var.VarGBD_TFCP).Rows.Count Then _lista_items = _tabla.Tables(c_Var.VarGBD_TFCP).Rows.Count - 1
             Dim fila As DataRow = _tabla.Tables(c_Var.VarGBD_TFCP).Rows(CInt(_lista_items))
             Dim forma As New FormaPago(fila(c_Var.VarGBD_C0).ToString(), fila(c_Var.var_FM_nombre).ToString(), fila(c_Var.var_FM_imagen).ToString(), fila(c_Var.var_FM_color).ToString(), fila(c_Var.var_FM_activo).ToString())
             Dim objeto As PanelTactil.ObjetoPanel = CrearObjetoPanel(forma, 0, 10)
@@ -822,7 +824,7 @@ Public Class frm_Principal
         End If
     End Function
 
-    Private Sub optColores_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optColores.CheckedChanged
+    Private Sub optColores_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optColores.CheckedChanged, optImagenes.CheckedChanged
         If optColores.Checked Then
             Me.panelFormasPago.ColorActivado = c_Var.Fix_True
 

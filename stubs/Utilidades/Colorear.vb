@@ -21,8 +21,6 @@ Namespace Global.Utilidades
         Private Shared ReadOnly Esquemas As Esquema() = {
             New Esquema(Color.FromArgb(235, 241, 250), Color.FromArgb(214, 226, 244), Color.FromArgb(20, 40, 80), Color.White, Color.Black,
                         Color.FromArgb(255, 250, 205), Color.FromArgb(190, 210, 240), Color.FromArgb(40, 80, 160), Color.FromArgb(60, 100, 170)),
-            New Esquema(Color.FromArgb(45, 45, 48), Color.FromArgb(62, 62, 66), Color.WhiteSmoke, Color.FromArgb(30, 30, 30), Color.White,
-                        Color.FromArgb(0, 90, 158), Color.FromArgb(80, 80, 85), Color.FromArgb(0, 122, 204), Color.FromArgb(0, 122, 204)),
             New Esquema(Color.FromArgb(238, 246, 236), Color.FromArgb(214, 234, 208), Color.FromArgb(30, 70, 30), Color.White, Color.Black,
                         Color.FromArgb(255, 245, 200), Color.FromArgb(186, 220, 176), Color.FromArgb(60, 130, 60), Color.FromArgb(80, 140, 80)),
             New Esquema(Color.FromArgb(250, 240, 230), Color.FromArgb(240, 222, 200), Color.FromArgb(90, 45, 10), Color.White, Color.Black,

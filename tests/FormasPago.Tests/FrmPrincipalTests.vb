@@ -127,11 +127,20 @@ Public Class FrmPrincipalTests
         Assert.False(f.fm_boton.Visible)
         ' Behind the licence check: the delete mode cmdEliminar sets for a licensed user.
         f.cmdSiguiente.PerformClick()
-        GetType(frm_Principal).GetMethod("ModoCambios").Invoke(f, Nothing)
-        GetType(frm_Principal).GetField("_tipoModifiCabecera", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, c_Var.var_Buscar)
-        f.cmdAceptar.PerformClick()
+        Dim eliminar As Action = Sub()
+                                     GetType(frm_Principal).GetMethod("ModoCambios").Invoke(f, Nothing)
+                                     GetType(frm_Principal).GetField("_tipoModifiCabecera", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, c_Var.var_Buscar)
+                                     f.cmdAceptar.PerformClick()
+                                 End Sub
+        eliminar()
         Assert.Equal(1, Filas(ruta, "Codigo = 2 AND Eliminado = 1"))
         Assert.Equal(3, Botones(f).Count)
+        Assert.Equal("3", f.txtcodigo.Text)
+        ' The last of the list: the one before it is shown.
+        f.cmdUltimo.PerformClick()
+        eliminar()
+        Assert.Equal(1, Filas(ruta, "Codigo = 5 AND Eliminado = 1"))
+        Assert.Equal(2, Botones(f).Count)
         Assert.Equal("3", f.txtcodigo.Text)
         Cerrar(f)
     End Sub
@@ -164,6 +173,13 @@ Public Class FrmPrincipalTests
         Assert.False(f.panelFormasPago.ColorActivado)
         f.optColores.Checked = True
         Assert.True(f.panelFormasPago.ColorActivado)
+        Cerrar(f)
+        ' A start with RestriccionAcceso = 0 ticks Imágenes and shows images.
+        Dim ruta As String = NuevoFichero()
+        Ejecutar(ruta, "UPDATE Del_config SET RestriccionAcceso = 0")
+        f = Abrir(ruta)
+        Assert.True(f.optImagenes.Checked)
+        Assert.False(f.panelFormasPago.ColorActivado)
         Cerrar(f)
     End Sub
 
