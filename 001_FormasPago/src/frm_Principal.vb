@@ -307,7 +307,7 @@ Public Class frm_Principal
         If Snapvnu.Read Then
             esNumericocodigo = IsNumeric(Snapvnu.Item(c_Var.var_FM_codigoNuevo))
 
-            If esNumericocodigo = c_Var.Fix_True Then
+            If esNumericocodigo = c_Var.Fix_False Then
                 txtcodigo.Text = c_Var.var_FM_codigos
             Else
                 txtcodigo.Text = (Snapvnu.Item(c_Var.var_FM_codigoNuevo) + c_Var.VarGBD_numero1)
@@ -925,8 +925,8 @@ Public Class frm_Principal
         _ConexionInformes = New OleDbConnection(cConex)
     End Sub
     ''' <summary>
-    ''' If the user cancels, _Connection stays Nothing. If Open fails, the error is ignored and the
-    ''' connection stays closed.
+    ''' If the user cancels, the program ends. If the file can't be opened, the error is shown and
+    ''' the program ends.
     ''' </summary>
     Private Sub AbrirConexion()
         Dim objOpenDialog As New OpenFileDialog
@@ -948,22 +948,26 @@ Public Class frm_Principal
                     Try
                         _Connection.Open()
                     Catch ex As Exception
+                        Throw
                     End Try
                 End If
 
             Catch ex As Exception
                 Dim reply = MessageBox.Show(c_Var.var_mensaje_error + ex.Message)
+                End
 
             End Try
         Else
+            End
 
         End If
 
     End Sub
     ''' <summary>
-    ''' _primera_carga is True only while InitializeComponent runs, and the change handlers check it
-    ''' together with _bModificado before entering edit mode. Colours are applied before scaling,
-    ''' and the scaled size becomes the baseline the resize handlers start from.
+    ''' _primera_carga is True while InitializeComponent runs and again once MostrarFormaPago has
+    ''' filled the fields; the change handlers check it together with _bModificado before entering
+    ''' edit mode. Colours are applied before scaling, and the scaled size becomes the baseline the
+    ''' resize handlers start from.
     ''' </summary>
     Sub lanzarPrincipal()
         _primera_carga = True

@@ -98,10 +98,15 @@ Public Class PruebasApp
         Pulsar(f.btnCashDro)
         Assert.False(f.btnCashDro.Valor)
         Assert.True(f.BtnOnOffCashKeeper.Valor)
-        Assert.Equal("001", Permisos1(0))
+        Assert.Null(Permisos1(0))
+        Assert.Equal("000", Permisos1(1))
         Dim aviso As Form = Assert.Single(_modales)
         Assert.Equal("frmAvisoCajon", aviso.Name)
         Assert.Equal(New Rectangle(f.GroupBox1.Location, New Size(520, 84)), aviso.Bounds)
+        f.Close()
+        f = Autocobro()
+        Assert.False(f.btnCashDro.Valor)
+        Assert.True(f.BtnOnOffCashKeeper.Valor)
     End Sub
 
     <Fact>
@@ -112,7 +117,7 @@ Public Class PruebasApp
         _reloj.Start()
         Pulsar(f.BtnOnOffCashKeeper)
         Assert.True(f.btnCashDro.Valor)
-        Assert.Equal("010", Permisos1(1))
+        Assert.Null(Permisos1(1))
         Assert.Equal("011", Permisos1(0))
         Assert.Equal("frmAvisoCajon", Assert.Single(_modales).Name)
     End Sub

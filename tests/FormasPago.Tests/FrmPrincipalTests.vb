@@ -26,6 +26,11 @@ Public Class FrmPrincipalTests
         Assert.Equal("EFECTIVO", f.txtnombre.Text)
         Assert.Equal(4, Botones(f).Count)
         Cerrar(f)
+        ' Cancelling the open dialog ends the program.
+        Dim programa As Process = Process.Start(New ProcessStartInfo("mono", Application.StartupPath & "/FormasPago.exe") With {.UseShellExecute = False})
+        Process.Start("timeout", "30 xdotool search --sync --name """ & c_Var.var_VentanaConexion & """ windowfocus --sync key Escape").WaitForExit()
+        Assert.True(programa.WaitForExit(30000))
+        Assert.Equal(0, programa.ExitCode)
     End Sub
 
     <Fact>
@@ -64,16 +69,16 @@ Public Class FrmPrincipalTests
     End Sub
 
     <Fact>
-    Sub F5_Nuevo_ProponeElPrimerCodigoLibreYLoGuarda()
+    Sub F5_Nuevo_ProponeElSiguienteAlMayorYLoGuarda()
         Dim ruta As String = NuevoFichero()
         Dim f As frm_Principal = Abrir(ruta)
         f.cmdNuevo.PerformClick()
         Assert.True(f.fm_boton.Visible)
-        Assert.Equal("4", f.txtcodigo.Text)
+        Assert.Equal("6", f.txtcodigo.Text)
         Assert.Equal("", f.txtnombre.Text)
         f.txtnombre.Text = "BIZUM"
         f.cmdAceptar.PerformClick()
-        Assert.Equal(1, Filas(ruta, "Codigo = 4 AND Nombre = 'BIZUM'"))
+        Assert.Equal(1, Filas(ruta, "Codigo = 6 AND Nombre = 'BIZUM'"))
         Assert.Equal(5, Botones(f).Count)
         Assert.Equal("BIZUM", f.txtnombre.Text)
         Assert.False(f.fm_boton.Visible)

@@ -37,15 +37,18 @@ Module AppGlobals
         Dim cadenabd As String = ResourceStringTable.ReadString(22868) & Application.StartupPath & ResourceStringTable.ReadString(22961)
         Dim conexion As New OleDb.OleDbConnection(cadenabd)
         conexion.Open()
-        Dim con As New Utilidades.ConexionBD(conexion)
-        Dim dr As DataTableReader
-        dr = con.ConsultaBD_DataTableReader(ResourceStringTable.ReadString(23016))
-        ' Only the first row is read.
-        If dr.Read Then
-            usuario = dr.Item(ResourceStringTable.ReadString(23077))
-            rol = dr.Item(ResourceStringTable.ReadString(23088))
-        End If
-        conexion.Close()
+        Try
+            Dim con As New Utilidades.ConexionBD(conexion)
+            Dim dr As DataTableReader
+            dr = con.ConsultaBD_DataTableReader(ResourceStringTable.ReadString(23016))
+            ' Only the first row is read.
+            If dr.Read Then
+                usuario = dr.Item(ResourceStringTable.ReadString(23077))
+                rol = dr.Item(ResourceStringTable.ReadString(23088))
+            End If
+        Finally
+            conexion.Close()
+        End Try
     End Sub
 
     Friend Translator As Utilidades.Idiomas

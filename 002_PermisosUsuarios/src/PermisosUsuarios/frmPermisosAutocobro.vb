@@ -122,11 +122,13 @@ Public Class frmPermisosAutocobro
         If _Cargando = False Then
             If btnCashDro.Valor = True Then
                 Dim Probado As Integer = DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 0")
+                If Probado = 0 Then GrabarCajon("INSERT INTO Permisos1 (IdTipo, Probado, Avisado, Lanzado) VALUES (?, 0, 0, 0)", 0)
             Else
-                ' Switching btnCashDro off clears its flags, turns BtnOnOffCashKeeper on and shows
-                ' the cash-drawer notice.
+                ' Switching btnCashDro off clears its flags, removes its row, turns
+                ' BtnOnOffCashKeeper on and shows the cash-drawer notice.
                 Dim Probado As Integer = DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 0")
                 Dim Avisado As Integer = DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Avisado = 0 WHERE IdTipo = 0")
+                GrabarCajon("DELETE FROM Permisos1 WHERE IdTipo = ?", 0)
                 DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 1")
                 BtnOnOffCashKeeper.Valor = 1
                 MostrarMensaje()
@@ -155,12 +157,13 @@ Public Class frmPermisosAutocobro
     Private Sub BtnOnOffCashKeeper_CambiaValor() Handles BtnOnOffCashKeeper.CambiaValor
         If _Cargando = False Then
             If BtnOnOffCashKeeper.Valor = True Then
-                DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 1")
+                If DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 1") = 0 Then GrabarCajon("INSERT INTO Permisos1 (IdTipo, Probado, Avisado, Lanzado) VALUES (?, 0, 0, 0)", 1)
             Else
-                ' Switching BtnOnOffCashKeeper off clears its flags, turns btnCashDro on and shows
-                ' the notice.
+                ' Switching BtnOnOffCashKeeper off clears its flags, removes its row, turns
+                ' btnCashDro on and shows the notice.
                 Dim Probado As Integer = DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 1")
                 Dim Lanzado As Integer = DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Lanzado = 0 WHERE IdTipo = 1")
+                GrabarCajon("DELETE FROM Permisos1 WHERE IdTipo = ?", 1)
                 Dim Avisado As Integer = DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 0")
                 btnCashDro.Valor = 1
                 MostrarMensaje()
@@ -179,6 +182,16 @@ Public Class frmPermisosAutocobro
 
     Private Sub Label_MouseLeave(sender As Object, e As EventArgs)
         sender.BackColor = Colorizer.ObtenerColor_Foco
+    End Sub
+
+    ''' <summary>
+    ''' Keeps a switch as cargarPermisos reads it: a machine that is on has a row in Permisos1 for
+    ''' its IdTipo, which sql gets as its parameter.
+    ''' </summary>
+    Private Sub GrabarCajon(sql As String, idTipo As Integer)
+        Dim cmd As New OleDbCommand(sql, DataConnection)
+        cmd.Parameters.AddWithValue("?", idTipo)
+        cmd.ExecuteNonQuery()
     End Sub
 #End Region
 
