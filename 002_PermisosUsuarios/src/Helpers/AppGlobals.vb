@@ -63,20 +63,20 @@ Module AppGlobals
 
     Public Sub UpdatePanelVisibility(ByVal panelControl As Panel)
         'Objetivo Control de resolucion del panel
-        If PanelVisibilityKey.Contains(ResourceStringTable.ReadString(5661)) Then panelControl.Visible = False
+        If DatabaseName.Contains(ResourceStringTable.ReadString(5661)) Then panelControl.Visible = False
     End Sub
     Friend Resizer As Utilidades.Redimensionar
     Friend Colorizer As Utilidades.Colorear
     Friend SessionUser As String
     Friend SessionRole As String
-    Friend ScaleX As Double
-    Friend ScaleY As Double
+    Friend BaseWidth As Double
+    Friend BaseHeight As Double
     Friend LanguageCode As String
-    Friend StoredLanguage As String
-    Friend PanelVisibilityKey As String
+    Friend RegistrationKey As String
+    Friend DatabaseName As String
     Friend DatabaseConnection As Utilidades.ConexionBD
     Friend InitialVariables As New Utilidades.VariablesIniciales
-    Friend PrimaryColor As Drawing.Color
-    Friend SecondaryColor As Drawing.Color
+    Friend ButtonBorderColor As Drawing.Color
+    Friend TextColor As Drawing.Color
 End Module
 End Namespace

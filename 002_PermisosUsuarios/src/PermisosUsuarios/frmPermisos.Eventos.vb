@@ -21,8 +21,8 @@ Partial Class frmPermisos
         Colorizer.ColorearFormulario(Me)
         trvPermisos.BackColor = Colorizer.ObtenercolorTextBox
         trvPermisos.ForeColor = Colorizer.Obtenercolorletra
-        Resizer.ObtenerDimensiones(ScaleX, ScaleY)
-        Resizer.CambiarTamaño(Me, Me.Width, Me.Height, ScaleX, ScaleY, True)
+        Resizer.ObtenerDimensiones(BaseWidth, BaseHeight)
+        Resizer.CambiarTamaño(Me, Me.Width, Me.Height, BaseWidth, BaseHeight, True)
         SaveWindowSize(sender, e)
         ApplyTranslation(Me)
 

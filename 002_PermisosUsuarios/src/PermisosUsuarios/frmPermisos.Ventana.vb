@@ -5,12 +5,12 @@ Partial Class frmPermisos
 
 
     ''' <summary>
-    ''' Records the current size as the baseline that the resize handlers read from ScaleX and
-    ''' ScaleY.
+    ''' Records the current size as the baseline that the resize handlers read from BaseWidth and
+    ''' BaseHeight.
     ''' </summary>
     Private Sub SaveWindowSize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.ResizeBegin
-        Helpers.AppGlobals.ScaleX = Me.Width
-        Helpers.AppGlobals.ScaleY = Me.Height
+        Helpers.AppGlobals.BaseWidth = Me.Width
+        Helpers.AppGlobals.BaseHeight = Me.Height
     End Sub
 
     ''' <summary>
@@ -23,11 +23,11 @@ Partial Class frmPermisos
         Dim altoAnterior As Double
         anchoAnterior = Me.Width
         altoAnterior = Me.Height
-        Me.Width = Helpers.AppGlobals.ScaleX
-        Me.Height = Helpers.AppGlobals.ScaleY
-        Helpers.AppGlobals.Resizer.CambiarTamaño(Me, Helpers.AppGlobals.ScaleX, Helpers.AppGlobals.ScaleY, anchoAnterior, altoAnterior, False)
-        Helpers.AppGlobals.ScaleX = Me.Width
-        Helpers.AppGlobals.ScaleY = Me.Height
+        Me.Width = Helpers.AppGlobals.BaseWidth
+        Me.Height = Helpers.AppGlobals.BaseHeight
+        Helpers.AppGlobals.Resizer.CambiarTamaño(Me, Helpers.AppGlobals.BaseWidth, Helpers.AppGlobals.BaseHeight, anchoAnterior, altoAnterior, False)
+        Helpers.AppGlobals.BaseWidth = Me.Width
+        Helpers.AppGlobals.BaseHeight = Me.Height
     End Sub
 
 
@@ -41,11 +41,11 @@ Partial Class frmPermisos
             Dim altoAnterior As Double
             anchoAnterior = Me.Width
             altoAnterior = Me.Height
-            Me.Width = Helpers.AppGlobals.ScaleX
-            Me.Height = Helpers.AppGlobals.ScaleY
-            Helpers.AppGlobals.Resizer.CambiarTamaño(Me, Helpers.AppGlobals.ScaleX, Helpers.AppGlobals.ScaleY, anchoAnterior, altoAnterior, False)
-            Helpers.AppGlobals.ScaleX = Me.Width
-            Helpers.AppGlobals.ScaleY = Me.Height
+            Me.Width = Helpers.AppGlobals.BaseWidth
+            Me.Height = Helpers.AppGlobals.BaseHeight
+            Helpers.AppGlobals.Resizer.CambiarTamaño(Me, Helpers.AppGlobals.BaseWidth, Helpers.AppGlobals.BaseHeight, anchoAnterior, altoAnterior, False)
+            Helpers.AppGlobals.BaseWidth = Me.Width
+            Helpers.AppGlobals.BaseHeight = Me.Height
         End If
     End Sub
 

@@ -34,9 +34,9 @@ Public Class frmPermisosAutocobro
         Resizer = tamaño
         LanguageCode = idiomaTrad
 
-        StoredLanguage = SessionUser & SessionRole
+        RegistrationKey = SessionUser & SessionRole
         InitializeConnection()
-        PanelVisibilityKey = GetDatabaseName()
+        DatabaseName = GetDatabaseName()
 
         lanzarPrincipal()
     End Sub
@@ -46,9 +46,9 @@ Public Class frmPermisosAutocobro
         DatabaseConnection = ConexionBD.AbrirConexion
         DataConnection = DatabaseConnection._conexion
         Resizer = New Redimensionar(DataConnection, SessionUser, SessionRole)
-        StoredLanguage = SessionUser & SessionRole
+        RegistrationKey = SessionUser & SessionRole
         InitializeConnection()
-        PanelVisibilityKey = GetDatabaseName()
+        DatabaseName = GetDatabaseName()
 
         LanguageCode = ""
 
@@ -68,18 +68,18 @@ Public Class frmPermisosAutocobro
         ' colour set.
         Colorizer = New Colorear(DataConnection, SessionUser, SessionRole, System.Reflection.Assembly.GetExecutingAssembly.GetName.Name & "Colores" & Me.GetType.ToString)
         Colorizer.ColorearFormulario(CType(Me, Form))
-        Resizer.ObtenerDimensiones(ScaleX, ScaleY)
-        Resizer.CambiarTamaño(CType(Me, Form), Me.Width, CDbl(Me.Height), ScaleX, ScaleY, True)
-        ' After the resize, ScaleX and ScaleY hold the form's new size rather than the factors
-        ' read above.
-        ScaleX = Me.Width
-        ScaleY = Me.Height
+        Resizer.ObtenerDimensiones(BaseWidth, BaseHeight)
+        Resizer.CambiarTamaño(CType(Me, Form), Me.Width, CDbl(Me.Height), BaseWidth, BaseHeight, True)
+        ' After the resize, BaseWidth and BaseHeight hold the form's new size, the baseline of the
+        ' resize handlers.
+        BaseWidth = Me.Width
+        BaseHeight = Me.Height
 
         ApplyTranslation(Me)
-        SecondaryColor = Colorizer.Obtenercolorletra
+        TextColor = Colorizer.Obtenercolorletra
         ' Must run after ColorearFormulario so the border colour already reflects the colour
         ' scheme.
-        PrimaryColor = cmd_Salir.FlatAppearance.BorderColor
+        ButtonBorderColor = cmd_Salir.FlatAppearance.BorderColor
     End Sub
 
 #End Region
