@@ -53,39 +53,37 @@ Partial Class frmPermisos
         Helpers.AppGlobals.Resizer.ReducirResolucion(Me)
     End Sub
     Private Sub OnZoom1MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fr_Zoom1.MouseMove
-        ' The integer is converted implicitly: any nonzero value gives True and 0 gives False,
-        ' which needs Option Strict Off.
-        LblInfo_Zoom1.Visible = 1 ' Boolean 
+        LblInfo_Zoom1.Visible = True
     End Sub
 
     Private Sub OnZoom1MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fr_Zoom1.MouseLeave
-        LblInfo_Zoom1.Visible = 0 ' Boolean
+        LblInfo_Zoom1.Visible = False
     End Sub
     Private Sub OnZoom2MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fr_Zoom2.MouseMove
-        LblInfo_Zoom2.Visible = 1
+        LblInfo_Zoom2.Visible = True
     End Sub
 
     Private Sub OnZoom2MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fr_Zoom2.MouseLeave
-        LblInfo_Zoom2.Visible = 0
+        LblInfo_Zoom2.Visible = False
     End Sub
 
     Private Sub OnZoom3MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fr_Zoom3.MouseMove
-        LblInfo_Zoom3.Visible = 1
+        LblInfo_Zoom3.Visible = True
     End Sub
 
     Private Sub OnZoom3MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fr_Zoom3.MouseLeave
-        LblInfo_Zoom3.Visible = 0
+        LblInfo_Zoom3.Visible = False
     End Sub
 
     Private Sub OnZoom4MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fr_Zoom4.MouseMove
-        LblInfo_Zoom4.Visible = 1
+        LblInfo_Zoom4.Visible = True
     End Sub
 
     Private Sub OnBanderaMouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Bandera.MouseMove
-        lblInfo_bandera.Visible = 1
+        lblInfo_bandera.Visible = True
     End Sub
     Private Sub OnBanderaMouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bandera.MouseLeave
-        lblInfo_bandera.Visible = 0
+        lblInfo_bandera.Visible = False
     End Sub
 
 
@@ -104,9 +102,9 @@ Partial Class frmPermisos
 
     Private Sub OnIdiomasTick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrIdiomas.Tick
         ' The timer is disabled first so that the layout adjustment runs once per enable.
-        tmrIdiomas.Enabled = 0 ' Boolean
+        tmrIdiomas.Enabled = False
         ' The panel ends 200 above the list's top, so a list at Top 500 gives a height of 300.
-        Frame4.Height = lbIdiomas.Top - 200 ' Number
+        Frame4.Height = lbIdiomas.Top - 200
     End Sub
 
 End Class

@@ -11,38 +11,19 @@ Partial Public Class frmPermisos
 
 #Region "DECLARACIONES"
 
-    ''' <summary>
-    ''' Class-level Dim fields are Private to this form, but other files of this partial class can
-    ''' still use them.
-    ''' </summary>
     Dim _conexionBD As ConexionBD
-    ''' <summary>
-    ''' Boolean flags start as False until code sets them, so logic that reads them before the form
-    ''' loads sees False.
-    ''' </summary>
     Dim _cambiosGuardados As Boolean
-    ''' <summary>
-    ''' Starts as Nothing, so calling members on it fails until a value is assigned.
-    ''' </summary>
     Dim _valorAnterior As String
     Dim _permisoCambiado As Boolean
     Dim _modoEdicion As Boolean
     Dim _idiomaCargado As Boolean
     Dim _zoomActivo As Boolean
-    ''' <summary>
-    ''' Starts as Nothing; code that reads it before it is assigned must check first.
-    ''' </summary>
     Dim _empleadoActual As Empleado
 #End Region
 
     'Requerido por el Diseñador de Windows Forms
     Private _components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' WithEvents lets Handles clauses bind event handlers to these fields. Assigning a new control
-    ''' to one of them detaches the handlers from the old instance and attaches them to the new one.
-    ''' Friend exposes every control below to any code in the same assembly, not only to this form.
-    ''' </summary>
     Friend WithEvents tmrIdiomas As System.Windows.Forms.Timer
     Friend WithEvents LblInfo_Zoom3 As System.Windows.Forms.Label
     Friend WithEvents LblInfo_Zoom4 As System.Windows.Forms.Label

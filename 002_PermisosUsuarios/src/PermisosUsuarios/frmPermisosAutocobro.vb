@@ -67,9 +67,9 @@ Public Class frmPermisosAutocobro
         ' The colour key is assembly name + "Colores" + full type name, so this form keeps its own
         ' colour set.
         Colorizer = New Colorear(DataConnection, SessionUser, SessionRole, System.Reflection.Assembly.GetExecutingAssembly.GetName.Name & "Colores" & Me.GetType.ToString)
-        Colorizer.ColorearFormulario(CType(Me, Form))
+        Colorizer.ColorearFormulario(Me)
         Resizer.ObtenerDimensiones(BaseWidth, BaseHeight)
-        Resizer.CambiarTamaño(CType(Me, Form), Me.Width, CDbl(Me.Height), BaseWidth, BaseHeight, True)
+        Resizer.CambiarTamaño(Me, Me.Width, Me.Height, BaseWidth, BaseHeight, True)
         ' After the resize, BaseWidth and BaseHeight hold the form's new size, the baseline of the
         ' resize handlers.
         BaseWidth = Me.Width
@@ -100,17 +100,17 @@ Public Class frmPermisosAutocobro
     ''' BtnOnOffCashKeeper). The Probado value read is not checked.
     ''' </summary>
     Public Sub cargarPermisos()
-        btnCashDro.Valor = 0
+        btnCashDro.Valor = False
         Dim dtr As DataTableReader = DatabaseConnection.ConsultaBD_DataTableReader("SELECT Probado FROM Permisos1 WHERE IdTipo = 0")
         If dtr.Read Then
-            btnCashDro.Valor = 1
+            btnCashDro.Valor = True
         End If
         dtr.Close()
 
-        BtnOnOffCashKeeper.Valor = 0
+        BtnOnOffCashKeeper.Valor = False
         dtr = DatabaseConnection.ConsultaBD_DataTableReader("SELECT Probado FROM Permisos1 WHERE IdTipo = 1")
         If dtr.Read Then
-            BtnOnOffCashKeeper.Valor = 1
+            BtnOnOffCashKeeper.Valor = True
         End If
         dtr.Close()
 
@@ -121,16 +121,15 @@ Public Class frmPermisosAutocobro
     Private Sub btnCashDro_CambiaValor() Handles btnCashDro.CambiaValor
         If _Cargando = False Then
             If btnCashDro.Valor = True Then
-                Dim Probado As Integer = DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 0")
-                If Probado = 0 Then GrabarCajon("INSERT INTO Permisos1 (IdTipo, Probado, Avisado, Lanzado) VALUES (?, 0, 0, 0)", 0)
+                If DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 0") = 0 Then GrabarCajon("INSERT INTO Permisos1 (IdTipo, Probado, Avisado, Lanzado) VALUES (?, 0, 0, 0)", 0)
             Else
                 ' Switching btnCashDro off clears its flags, removes its row, turns
                 ' BtnOnOffCashKeeper on and shows the cash-drawer notice.
-                Dim Probado As Integer = DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 0")
-                Dim Avisado As Integer = DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Avisado = 0 WHERE IdTipo = 0")
+                DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 0")
+                DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Avisado = 0 WHERE IdTipo = 0")
                 GrabarCajon("DELETE FROM Permisos1 WHERE IdTipo = ?", 0)
                 DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 1")
-                BtnOnOffCashKeeper.Valor = 1
+                BtnOnOffCashKeeper.Valor = True
                 MostrarMensaje()
             End If
 
@@ -161,11 +160,11 @@ Public Class frmPermisosAutocobro
             Else
                 ' Switching BtnOnOffCashKeeper off clears its flags, removes its row, turns
                 ' btnCashDro on and shows the notice.
-                Dim Probado As Integer = DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 1")
-                Dim Lanzado As Integer = DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Lanzado = 0 WHERE IdTipo = 1")
+                DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 1")
+                DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Lanzado = 0 WHERE IdTipo = 1")
                 GrabarCajon("DELETE FROM Permisos1 WHERE IdTipo = ?", 1)
-                Dim Avisado As Integer = DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 0")
-                btnCashDro.Valor = 1
+                DatabaseConnection.GrabacionBD("UPDATE Permisos1 SET Probado = 0 WHERE IdTipo = 0")
+                btnCashDro.Valor = True
                 MostrarMensaje()
             End If
 
@@ -198,10 +197,10 @@ Public Class frmPermisosAutocobro
     Sub MostrarMensaje()
         ' The notice opens modally at GroupBox1's position, 520 wide to match the group box and 84
         ' high.
-        Dim aa As System.Drawing.Point = GroupBox1.Location
-        Dim bb As New System.Drawing.Size(520, 84)
-        Dim ventana As New frmAvisoCajon(aa, bb)
-        Dim resultFrmMensaje As DialogResult = ventana.ShowDialog()
+        Dim posicion As System.Drawing.Point = GroupBox1.Location
+        Dim tamaño As New System.Drawing.Size(520, 84)
+        Dim ventana As New frmAvisoCajon(posicion, tamaño)
+        ventana.ShowDialog()
     End Sub
 End Class
 End Namespace
