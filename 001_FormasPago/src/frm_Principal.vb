@@ -13,7 +13,7 @@ Public Class frm_Principal
     Inherits System.Windows.Forms.Form
 
     Dim _Utilidades As Utilidades1
-    Dim _FromatoFecha As Boolean = False
+    Dim _FormatoFecha As Boolean = False
     Dim _codigo_barras As Boolean = False
     Dim _leer_codigo_barras As Boolean = False
     Dim _bUsarRatonTactil As Boolean
@@ -27,7 +27,7 @@ Public Class frm_Principal
     Dim _TipoProcesador As String = ""
     Dim _bModificado As Boolean = False
     Dim _primera_carga As Boolean = False
-    Dim _cfg_codigo As Long
+    Dim _codigo_actual As Long
     ''' <summary>
     ''' Edit mode: empty, c_Var.var_Nuevo, c_Var.var_Modificar or c_Var.var_Buscar. cmdAceptar
     ''' branches on it.
@@ -281,7 +281,7 @@ Public Class frm_Principal
     End Sub
 
     ''' <summary>
-    ''' _cfg_codigo becomes the value read plus c_Var.VarGBD_numero1, or 1 when the query returns no
+    ''' _codigo_actual becomes the value read plus c_Var.VarGBD_numero1, or 1 when the query returns no
     ''' row. The second query depends on whether the connection string contains c_Var.bd_comparador
     ''' or c_Var.bd_comparador2.
     ''' </summary>
@@ -292,9 +292,9 @@ Public Class frm_Principal
         Dim Snapvnu As DataTableReader = _cn.ConsultaBD_DataTableReader(cSqlVnu)
         Dim lCodigo As Long
         If Snapvnu.Read Then
-            _cfg_codigo = Long.Parse(Snapvnu.Item(c_Var.var_FM_codigo)) + c_Var.VarGBD_numero1
+            _codigo_actual = Long.Parse(Snapvnu.Item(c_Var.var_FM_codigo)) + c_Var.VarGBD_numero1
         Else
-            _cfg_codigo = 1
+            _codigo_actual = 1
         End If
 
         cSqlVnu = c_Var.var_FM_DatosNuevos1
@@ -318,24 +318,24 @@ Public Class frm_Principal
 
         ' While the proposed code is found, the loop keeps adding c_Var.VarGBD_numero1 and stops
         ' at the first code the lookup returns zero for. Each step is one query.
-        lCodigo = buscarstock_cantidad(txtcodigo.Text)
+        lCodigo = BuscarCodigoEnUso(txtcodigo.Text)
         If lCodigo > c_Var.VarGBD_CERO Then
             txtcodigo.Text = CStr(lCodigo)
 
 
-            If buscarstock_cantidad(txtcodigo.Text) > c_Var.VarGBD_CERO Then
+            If BuscarCodigoEnUso(txtcodigo.Text) > c_Var.VarGBD_CERO Then
 
 
-                Dim lid_id As Long = lCodigo + c_Var.VarGBD_numero1
+                Dim lSiguiente As Long = lCodigo + c_Var.VarGBD_numero1
 
 
-                txtcodigo.Text = CStr(lid_id)
+                txtcodigo.Text = CStr(lSiguiente)
 
-                Do While buscarstock_cantidad(txtcodigo.Text) > c_Var.VarGBD_CERO
+                Do While BuscarCodigoEnUso(txtcodigo.Text) > c_Var.VarGBD_CERO
 
 
-                    lid_id = lid_id + c_Var.VarGBD_numero1
-                    txtcodigo.Text = CStr(lid_id)
+                    lSiguiente = lSiguiente + c_Var.VarGBD_numero1
+                    txtcodigo.Text = CStr(lSiguiente)
 
                 Loop
             End If
@@ -345,23 +345,23 @@ Public Class frm_Principal
 
 
     ''' <summary>
-    ''' Single quotes are doubled so the code stays inside the SQL string literal. Returns the first
-    ''' column of the first row, or zero when the query built with _cfg_codigo finds no row.
+    ''' Single quotes are doubled so the code stays inside the SQL string literal. Returns the code
+    ''' when a row other than the one of _codigo_actual already holds it, or zero when none does.
     ''' </summary>
-    Private Function buscarstock_cantidad(ByVal codigo As String) As Long
+    Private Function BuscarCodigoEnUso(ByVal codigo As String) As Long
 
-        Dim Mreader As DataTableReader
-        Dim Mlid_id As Long
-        Dim Msql As String
-        Msql = c_Var.var_FM_codigo_buscar & Replace(codigo, "'", "''") & c_Var.var_FM_cfg_codigo & CStr(_cfg_codigo) & c_Var.var_FM_cierre
-        Mreader = _cn.ConsultaBD_DataTableReader(Msql)
-        Mlid_id = c_Var.VarGBD_CERO
-        If Mreader.Read Then
-            Mlid_id = Mreader.Item(c_Var.VarGBD_C0)
+        Dim reader As DataTableReader
+        Dim lCodigo As Long
+        Dim sql As String
+        sql = c_Var.var_FM_codigo_buscar & Replace(codigo, "'", "''") & c_Var.var_FM_cfg_codigo & CStr(_codigo_actual) & c_Var.var_FM_cierre
+        reader = _cn.ConsultaBD_DataTableReader(sql)
+        lCodigo = c_Var.VarGBD_CERO
+        If reader.Read Then
+            lCodigo = reader.Item(c_Var.VarGBD_C0)
 
         End If
 
-        buscarstock_cantidad = Mlid_id
+        BuscarCodigoEnUso = lCodigo
 
 
     End Function
@@ -429,7 +429,7 @@ Public Class frm_Principal
 
     End Sub
 
-    Private Sub cmdCancler_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancelar.Click
+    Private Sub cmdCancelar_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancelar.Click
         Cancelar()
 
     End Sub
@@ -486,7 +486,7 @@ Public Class frm_Principal
     ''' successful save.
     ''' </summary>
     Private Sub cmdAceptar_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAceptar.Click
-        Dim lBuscar As Long = buscarstock_cantidad(Me.txtcodigo.Text)
+        Dim lBuscar As Long = BuscarCodigoEnUso(Me.txtcodigo.Text)
         Select Case _tipoModifiCabecera
 
             Case c_Var.var_Nuevo
@@ -562,7 +562,7 @@ Public Class frm_Principal
         End If
     End Function
 
-    Private Sub imgFoto_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles picImagen.Click
+    Private Sub picImagen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles picImagen.Click
         CargoImagen()
     End Sub
     Sub CargoImagen()
@@ -603,7 +603,7 @@ Public Class frm_Principal
 
         cSql1 = c_Var.Sql_Lm_Dsd_Vnu_Serv + CStr(c_Var.VarGBD_numero1) + c_Var.VarGBD_menosmenos
 
-        _cn.Update_BD_Local(c_Var.TablaDelConfig, cSql1, _ruta, _bSugerirRuta, c_Var.cteWhere + CStr(_cfg_codigo), c_Var.Fix_True, CStr(c_Var.VarGBD_C1), c_Var.VarGBD_EMPTY, c_Var.VarGBD_EMPTY, _codigohijo)
+        _cn.Update_BD_Local(c_Var.TablaDelConfig, cSql1, _ruta, _bSugerirRuta, c_Var.cteWhere + CStr(_codigo_actual), c_Var.Fix_True, CStr(c_Var.VarGBD_C1), c_Var.VarGBD_EMPTY, c_Var.VarGBD_EMPTY, _codigohijo)
         CargarFormasPago()
 
         MostrarFormaPago()
@@ -654,7 +654,7 @@ Public Class frm_Principal
     ''' <summary>
     ''' Shows row _lista_items of the VarGBD_TFCP table (the last row when _lista_items is past the end,
     ''' as after deleting the last), or empty fields when it has no rows, and ends
-    ''' any edit mode. _cfg_codigo becomes the shown code, which the code lookup leaves out and
+    ''' any edit mode. _codigo_actual becomes the shown code, which the code lookup leaves out and
     ''' GuardarCMD_Hijo deletes. _primera_carga is False while the fields are filled, so Text_Change
     ''' takes this for no edit; a user's typing afterwards is one.
     ''' </summary>
@@ -669,7 +669,7 @@ Public Class frm_Principal
             Dim fila As DataRow = _tabla.Tables(c_Var.VarGBD_TFCP).Rows(CInt(_lista_items))
             Dim forma As New FormaPago(fila(c_Var.VarGBD_C0).ToString(), fila(c_Var.var_FM_nombre).ToString(), fila(c_Var.var_FM_imagen).ToString(), fila(c_Var.var_FM_color).ToString(), fila(c_Var.var_FM_activo).ToString())
             Dim objeto As PanelTactil.ObjetoPanel = CrearObjetoPanel(forma, 0, 10)
-            _cfg_codigo = fila(c_Var.VarGBD_C0)
+            _codigo_actual = fila(c_Var.VarGBD_C0)
             txtcodigo.Text = forma.codigo
             txtnombre.Text = forma.nombre
             cmdColor.BackColor = objeto.ColorBoton
@@ -681,7 +681,7 @@ Public Class frm_Principal
     End Sub
 
     ''' <summary>
-    ''' Stores the shown payment method: a new row in mode Nuevo, else the row of code _cfg_codigo.
+    ''' Stores the shown payment method: a new row in mode Nuevo, else the row of code _codigo_actual.
     ''' An image picked outside the images folder is copied into it, so the row keeps only its file
     ''' name. The list is then reloaded and the stored row shown. False when ComprobarDatos refuses.
     ''' </summary>
@@ -701,7 +701,7 @@ Public Class frm_Principal
         cmd.Parameters.AddWithValue("@nombre", Trim(txtnombre.Text))
         cmd.Parameters.AddWithValue("@imagen", imagen)
         cmd.Parameters.AddWithValue("@color", IIf(cmdColor.Tag Is Nothing, c_Var.VarGBD_EMPTY, cmdColor.Tag))
-        If _tipoModifiCabecera <> c_Var.var_Nuevo Then cmd.Parameters.AddWithValue("@anterior", _cfg_codigo)
+        If _tipoModifiCabecera <> c_Var.var_Nuevo Then cmd.Parameters.AddWithValue("@anterior", _codigo_actual)
         cmd.ExecuteNonQuery()
         CargarFormasPago()
         BuscarEnTabla(Trim(txtcodigo.Text))
