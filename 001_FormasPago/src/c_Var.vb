@@ -5,7 +5,6 @@
 Module c_Var
     Public Const Fix_True As Boolean = True
     Public Const Fix_False As Boolean = False
-    Public Const Fix_Cero As Integer = 0
     Public Const Fix_DEMO As String = "DEMO"
     Public Const var_DEMO As String = Fix_DEMO
 

@@ -1,4 +1,4 @@
-Imports System.data.OleDb
+Imports System.Data.OleDb
 Imports System.IO
 Imports Avisos
 Imports PanelTactil
@@ -168,7 +168,7 @@ Public Class frm_Principal
         MostrarFormaPago()
         ' Frame4 is hidden when the database name contains c_Var.bdRestaurante.
         If _RutaBD.Contains(c_Var.bdRestaurante) Then
-            Frame4.Visible = c_Var.Fix_Cero
+            Frame4.Visible = c_Var.Fix_False
         End If
 
 
@@ -275,7 +275,7 @@ Public Class frm_Principal
 
         Else
             Dim f As New Avisos.frmAvisoLimite(_Connection, _usuario, _clave, _Redimension, _idioma, c_Var.Tablas_TPagos)
-            Dim reply = f.ShowDialog()
+            f.ShowDialog()
 
         End If
     End Sub
@@ -530,7 +530,7 @@ Public Class frm_Principal
         If mensaje = c_Var.var_DEMO Then
 
             Dim f As New frmModCaducado(_Connection, _usuario, _clave, _Redimension, _idioma)
-            Dim ret = f.ShowDialog()
+            f.ShowDialog()
 
 
         Else
@@ -589,11 +589,6 @@ Public Class frm_Principal
                     End If
                 End If
             End If
-
-
-        Else
-
-
         End If
     End Sub
 
@@ -620,7 +615,6 @@ Public Class frm_Principal
         codigoB = f.Buscar(_Connection)
         If codigoB <> c_Var.var_sin_valores Then
             Dim codigosinespacio As String = Split(codigoB, c_Var.VarGBD_menosmenos)(1)
-            Dim nombresinespacio As String = Split(codigoB, c_Var.VarGBD_menosmenos)(0)
             BuscarEnTabla(codigosinespacio)
             MostrarFormaPago()
         End If
@@ -641,7 +635,6 @@ Public Class frm_Principal
         Dim fila As DataRow
         For Each fila In _tabla.Tables(c_Var.VarGBD_TFCP).Rows
             Dim forma As New FormaPago(fila(c_Var.VarGBD_C0).ToString(), fila(c_Var.var_FM_nombre).ToString(), fila(c_Var.var_FM_imagen).ToString(), fila(c_Var.var_FM_color).ToString(), fila(c_Var.var_FM_activo).ToString())
-            objpanel_FormaPago = New PanelTactil.ObjetoPanel()
             objpanel_FormaPago = CrearObjetoPanel(forma, i, 10)
             objpanel_FormaPago.ColorMarcoBoton = _color_boton
             AddHandler objpanel_FormaPago.ClickBoton, AddressOf objpanel_FormaPago_ClickBoton
@@ -716,7 +709,6 @@ Public Class frm_Principal
     Public Function CrearObjetoPanel(valor As Object, i As Integer, tamLetra As Integer) As PanelTactil.ObjetoPanel
         Dim objeto As New PanelTactil.ObjetoPanel()
         Dim forma As FormaPago = CType(valor, FormaPago)
-        objeto = New PanelTactil.ObjetoPanel()
         objeto.VisibleLabel = True
         objeto.AlineacionTextoLabel = ContentAlignment.MiddleCenter
         objeto.ColorLetraLabel = lblTitulo.ForeColor
@@ -756,10 +748,8 @@ Public Class frm_Principal
     ''' valor is the ObjetoPanel that was clicked. A button without a FormaPago does nothing.
     ''' </summary>
     Private Sub objpanel_FormaPago_ClickBoton(sender As Object, valor As Object)
-        Dim objeto As New PanelTactil.ObjetoPanel()
-        objeto = CType(valor, PanelTactil.ObjetoPanel)
-        If objeto.Valor Is Nothing Then
-        Else
+        Dim objeto As PanelTactil.ObjetoPanel = CType(valor, PanelTactil.ObjetoPanel)
+        If objeto.Valor IsNot Nothing Then
             Dim forma As FormaPago = CType(objeto.Valor, FormaPago)
             BuscarEnTabla(forma.codigo)
             MostrarFormaPago()
@@ -777,7 +767,7 @@ Public Class frm_Principal
         If mensaje = c_Var.var_DEMO Then
 
             Dim f As New frmModCaducado(_Connection, _usuario, _clave, _Redimension, _idioma)
-            Dim ret = f.ShowDialog()
+            f.ShowDialog()
 
 
         Else
@@ -788,7 +778,6 @@ Public Class frm_Principal
             If codigoB <> c_Var.var_sin_valores Then
                 CargarFormasPago()
                 Dim codigosinespacio As String = Split(codigoB, c_Var.VarGBD_menosmenos)(1)
-                Dim nombresinespacio As String = Split(codigoB, c_Var.VarGBD_menosmenos)(0)
                 BuscarEnTabla(codigosinespacio)
                 MostrarFormaPago()
             End If
@@ -857,9 +846,6 @@ Public Class frm_Principal
                 End If
 
             End If
-
-        Else
-
         End If
 
     End Sub
@@ -872,7 +858,7 @@ Public Class frm_Principal
     Private Sub frm_Principal_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         If ComprobarFecha() Then
             Dim f As New frmModCaducado(_Connection, _usuario, _clave, _Redimension, _idioma)
-            Dim ret = f.ShowDialog()
+            f.ShowDialog()
             _frm_Principal = Nothing
             Me.Close()
         End If
@@ -953,7 +939,7 @@ Public Class frm_Principal
                 End If
 
             Catch ex As Exception
-                Dim reply = MessageBox.Show(c_Var.var_mensaje_error + ex.Message)
+                MessageBox.Show(c_Var.var_mensaje_error + ex.Message)
                 End
 
             End Try
@@ -990,7 +976,6 @@ Public Class frm_Principal
 
         Dim sRutaDB As String
         Dim sNombreDB As String
-        sRutaDB = ""
         sRutaDB = Split(System.IO.Path.GetFileName(_Connection.DataSource), c_Var.VarGBD_PUNTO)(0)
 
         If LCase(_Connection.ConnectionString).Contains(c_Var.bd_comparador) Or LCase(_Connection.ConnectionString).Contains(c_Var.bd_comparador2) Then

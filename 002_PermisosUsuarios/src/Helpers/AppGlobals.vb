@@ -9,7 +9,7 @@ Module AppGlobals
     Friend AppConnection As OleDbConnection
 
     Sub InitializeConnection()
-        'Objetivo Conecxion con la ruta rutaBD
+        'Objetivo Conexion con la ruta rutaBD
         Dim cadenabd As String = ResourceStringTable.ReadString(22868) & Application.StartupPath & ResourceStringTable.ReadString(22961)
         AppConnection = New OleDbConnection(cadenabd)
     End Sub
