@@ -64,7 +64,7 @@ Module c_Var
     Public Const var_FM_DatosNuevos1 As String = "SELECT Codigo AS codigoNuevo FROM FormasPago ORDER BY Codigo DESC LIMIT 1"
     Public Const var_FM_DatosNuevos2 As String = "SELECT TOP 1 Codigo AS codigoNuevo FROM FormasPago ORDER BY Codigo DESC"
     Public Const var_FM_codigo_buscar As String = "SELECT Codigo FROM FormasPago WHERE Codigo = '"
-    Public Const var_FM_cfg_codigo As String = "' AND Codigo <> "
+    Public Const var_FM_codigo_actual As String = "' AND Codigo <> "
     Public Const var_FM_cierre As String = ""
     Public Const var_FM_codigo_igual As String = "SELECT Nombre FROM FormasPago WHERE Codigo = "
     Public Const var_FM_Insertar As String = "INSERT INTO FormasPago (Codigo, Nombre, Imagen, Color, Activo, Eliminado) VALUES (?, ?, ?, ?, 1, 0)"

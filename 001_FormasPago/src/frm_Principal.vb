@@ -353,7 +353,7 @@ Public Class frm_Principal
         Dim reader As DataTableReader
         Dim lCodigo As Long
         Dim sql As String
-        sql = c_Var.var_FM_codigo_buscar & Replace(codigo, "'", "''") & c_Var.var_FM_cfg_codigo & CStr(_codigo_actual) & c_Var.var_FM_cierre
+        sql = c_Var.var_FM_codigo_buscar & Replace(codigo, "'", "''") & c_Var.var_FM_codigo_actual & CStr(_codigo_actual) & c_Var.var_FM_cierre
         reader = _cn.ConsultaBD_DataTableReader(sql)
         lCodigo = c_Var.VarGBD_CERO
         If reader.Read Then
